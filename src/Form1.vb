@@ -18,7 +18,7 @@ Public Class Form1
         settings.ShowDialog(Me)
         PopulateBurn()
         Dim s As String = io_d.ReadFile("calories.txt")
-        Dim ss As String() = s.Split(vbCrLf)
+        Dim ss As String() = s.Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
         For x As Int64 = 0 To ss.GetUpperBound(0)
             Dim item As String = ss(x)
             Dim itemss As String() = item.Split("#")
@@ -59,9 +59,9 @@ Public Class Form1
             End If
 
         Next
-        ' The file name comes from the short date string, so loading must build it the same way.
+        ' The file name is the date as yyyy-MM-dd, so loading must build it the same way.
         ' Saving the same date overwrites the earlier file.
-        io_d.WriteText(s, MonthCalendar1.SelectionStart.ToShortDateString & ".cal")
+        io_d.WriteText(s, MonthCalendar1.SelectionStart.ToString("yyyy-MM-dd") & ".cal")
         io_d.GetCalFiles()
         MsgBox("Sucesfully saved!", MsgBoxStyle.Exclamation)
 
@@ -75,9 +75,9 @@ Public Class Form1
     Private Sub MonthCalendar1_DateChanged_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar1.DateChanged
         Dim s As String = ""
         ' When the date has no file, the table is left as it is, rows included.
-        If FileIO.FileSystem.FileExists(e.Start.ToShortDateString & ".cal") Then
+        If FileIO.FileSystem.FileExists(e.Start.ToString("yyyy-MM-dd") & ".cal") Then
             DataGridView2.Rows.Clear()
-            s = io_d.ReadFile(e.Start.ToShortDateString & ".cal")
+            s = io_d.ReadFile(e.Start.ToString("yyyy-MM-dd") & ".cal")
             Dim ss As String() = s.Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
             For x As Integer = 1 To ss.GetUpperBound(0)
                 Dim r As String = ss(x)

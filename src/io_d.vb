@@ -3,7 +3,7 @@ Imports System.IO
 Module io_d
     Function ReadFile(ByVal file As String) As String
         Dim fileStream As Stream = IO.File.Open(file, FileMode.Open)
-        Dim fileb((FileLen(file))) As Byte
+        Dim fileb(FileLen(file) - 1) As Byte
         fileStream.Read(fileb, 0, FileLen(file))
         Dim RetFile As New System.Text.UTF8Encoding
         fileStream.Close()
