@@ -23,6 +23,7 @@ Public Class JobTests
     Public Sub ProfileStoredByOkIsShownAgainAtTheNextStartAndItsBoxesTakeOnlyNumbers()
         StartForm1(Sub(dialog)
                        TypeProfile(dialog, "", "160.5", "65", True)
+                       ' Each key reaches the box as the window message WM_CHAR (&H102), as typing sends it.
                        For Each typed As Char In "4x1"
                            dialog.TextBox1.WindowTarget.OnMessage(Message.Create(dialog.TextBox1.Handle, &H102, New IntPtr(AscW(typed)), IntPtr.Zero))
                        Next
