@@ -105,6 +105,8 @@ Public Class Form1
             Dim DoResponse As HttpWebResponse = DoRequest.GetResponse()
             Dim GrabContent As StreamReader = New StreamReader(DoResponse.GetResponseStream)
             Dim Content As String = GrabContent.ReadToEnd()
+            GrabContent.Close()
+            DoResponse.Close()
             Dim lines() As String = Content.Split("|")
             Me.UpdateLK(lines(0))
             adurl = lines(1)

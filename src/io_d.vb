@@ -12,7 +12,7 @@ Module io_d
     Sub WriteText(ByVal text As String, ByVal file As String)
         If FileIO.FileSystem.FileExists(file) Then FileIO.FileSystem.DeleteFile(file)
         Dim fileStream As Stream = IO.File.Open(file, FileMode.CreateNew)
-        Dim en As New System.Text.ASCIIEncoding()
+        Dim en As New System.Text.UTF8Encoding()
         Dim bytelist As Byte() = en.GetBytes(text)
         fileStream.Write(bytelist, 0, bytelist.Length)
         fileStream.Flush()
@@ -34,6 +34,7 @@ Module io_d
             fileData(fileData.GetUpperBound(0)) = Mid(calFile.Name, 1, calFile.Name.Length - 4)
             ReDim Preserve fileData(fileData.GetUpperBound(0) + 1)
         Next
+        ReDim Preserve fileData(fileData.GetUpperBound(0) - 1)
         Form1.MonthCalendar1.BoldedDates = fileData
     End Sub
 End Module
