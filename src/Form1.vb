@@ -135,17 +135,15 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This totals every .cal file in the current directory. Column 1 accumulates into tburn and
-    ''' column 2 into tcal. The labels are refreshed per file, so they show the running sum, and
+    ''' This totals every .cal file in the current directory. Column 1 accumulates into tintake and
+    ''' column 2 into tburned. The labels are refreshed per file, so they show the running sum, and
     ''' with no files they stay unchanged.
     ''' </summary>
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim rslt As String = ""
         Dim currentDirInfo As New System.IO.DirectoryInfo(Environment.CurrentDirectory)
         Dim fis() As System.IO.FileInfo = currentDirInfo.GetFiles("*.cal")
-        Dim tDates() As Date = New DateTime() {New Date}
-        Dim tburn As Double = 0
-        Dim tcal As Double = 0
+        Dim tintake As Double = 0
+        Dim tburned As Double = 0
         For Each fi As System.IO.FileInfo In fis
             Dim s As String = io_d.ReadFile(fi.FullName)
             Dim ss As String() = s.Split(vbCrLf)
@@ -154,16 +152,16 @@ Public Class Form1
                 Dim lnss As String() = ln.Split(Chr(0))
                 If lnss.Length = 3 Then
                     If IsNumeric(lnss(1)) Then
-                        tburn += lnss(1)
+                        tintake += lnss(1)
                     End If
                     If IsNumeric(lnss(2)) Then
-                        tcal += lnss(2)
+                        tburned += lnss(2)
                     End If
                 End If
             Next
-            Label2.Text = "Total Calorie Intake: " & tburn
-            Label3.Text = "Total Calories Burned: " & tcal
-            Label4.Text = "Net: " & tburn - tcal
+            Label2.Text = "Total Calorie Intake: " & tintake
+            Label3.Text = "Total Calories Burned: " & tburned
+            Label4.Text = "Net: " & tintake - tburned
         Next
 
     End Sub
