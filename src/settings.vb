@@ -18,8 +18,8 @@ Public Class settings
 
     Private Sub settings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Non-administrators see the warning text, and administrators get a plain prompt instead.
-        Dim wr As New WindowsPrincipal(WindowsIdentity.GetCurrent())
-        If wr.IsInRole(WindowsBuiltInRole.Administrator) Then
+        Dim principal As New WindowsPrincipal(WindowsIdentity.GetCurrent())
+        If principal.IsInRole(WindowsBuiltInRole.Administrator) Then
             Label1.Text = "Please enter the following details to get more accurate measurements!"
         Else
             Label1.Visible = True
@@ -75,9 +75,9 @@ Public Class settings
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Converts centimetres to inches in place, so 180 cm becomes 70.74. Text that does not
         ' parse becomes 0.
-        Dim inches As Double
-        Double.TryParse(TextBox3.Text, inches)
-        TextBox3.Text = inches * 0.393
+        Dim centimetres As Double
+        Double.TryParse(TextBox3.Text, centimetres)
+        TextBox3.Text = centimetres * 0.393
     End Sub
 
     Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.TextChanged
@@ -91,8 +91,8 @@ Public Class settings
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' Converts kilograms to pounds in place, so 70 kg becomes 154.35. Text that does not parse
         ' becomes 0.
-        Dim pounds As Double
-        Double.TryParse(TextBox2.Text, pounds)
-        TextBox2.Text = pounds * 2.205
+        Dim kilograms As Double
+        Double.TryParse(TextBox2.Text, kilograms)
+        TextBox2.Text = kilograms * 2.205
     End Sub
 End Class
