@@ -5,15 +5,15 @@ Module io_d
         Dim fileStream As Stream = IO.File.Open(file, FileMode.Open)
         Dim fileb(FileLen(file) - 1) As Byte
         fileStream.Read(fileb, 0, FileLen(file))
-        Dim RetFile As New System.Text.UTF8Encoding
+        Dim encoding As New System.Text.UTF8Encoding
         fileStream.Close()
-        Return RetFile.GetString(fileb)
+        Return encoding.GetString(fileb)
     End Function
     Sub WriteText(ByVal text As String, ByVal file As String)
         If FileIO.FileSystem.FileExists(file) Then FileIO.FileSystem.DeleteFile(file)
         Dim fileStream As Stream = IO.File.Open(file, FileMode.CreateNew)
-        Dim en As New System.Text.UTF8Encoding()
-        Dim bytelist As Byte() = en.GetBytes(text)
+        Dim encoding As New System.Text.UTF8Encoding()
+        Dim bytelist As Byte() = encoding.GetBytes(text)
         fileStream.Write(bytelist, 0, bytelist.Length)
         fileStream.Flush()
         fileStream.Close()
@@ -23,7 +23,6 @@ Module io_d
     ''' working folder must be a date the current culture can parse, or the loop throws.
     ''' </summary>
     Sub GetCalFiles()
-        Dim jul As String = String.Empty
         Dim folder As New System.IO.DirectoryInfo(System.Environment.CurrentDirectory)
         Dim fileList As System.IO.FileInfo() = folder.GetFiles("*.cal")
         Dim fileData As System.DateTime() = New System.DateTime(0) {}
