@@ -6,7 +6,7 @@ Public Class Form1
 
     Dim BMR As Double
     Dim SAVED As Boolean = False
-    Public Const APP_INDENT As String = "diet"
+    Public Const APP_IDENT As String = "diet"
     Dim adurl As String = ""
 
 
@@ -25,11 +25,11 @@ Public Class Form1
             DataGridView1.Rows.Add(itemss)
         Next
 
-        Dim bl As Boolean
+        Dim gender As Boolean
         ' A missing or unparsable setting gives False, which selects the second formula.
-        Boolean.TryParse(GetSetting("RenteLor Software", "config", "gender", ""), bl)
+        Boolean.TryParse(GetSetting("RenteLor Software", "config", "gender", ""), gender)
 
-        If bl Then
+        If gender Then
             ' CDbl throws unless the settings dialog has stored numeric weigth, height and age
             ' values.
             BMR = 786 + (4.35 * CDbl(GetSetting("RenteLor Software", "config", "weigth", "")) + 0.71 * CDbl(GetSetting("RenteLor Software", "config", "height", "")) - 4.7 * CDbl(GetSetting("RenteLor Software", "config", "age", "")))
@@ -100,7 +100,7 @@ Public Class Form1
     Private Sub RetrieveAd()
 
         Try
-            Dim url As String = "http://ads.example/advertisement.php?app=" & APP_INDENT
+            Dim url As String = "http://ads.example/advertisement.php?app=" & APP_IDENT
             Dim DoRequest As HttpWebRequest = HttpWebRequest.Create(url)
             Dim DoResponse As HttpWebResponse = DoRequest.GetResponse()
             Dim GrabContent As StreamReader = New StreamReader(DoResponse.GetResponseStream)
