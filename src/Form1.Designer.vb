@@ -41,7 +41,7 @@ Partial Class Form1
         Me.DataGridView1 = New System.Windows.Forms.DataGridView
         Me.Food = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.PortionSize = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.Colories = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Calories = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel
         Me.Label5 = New System.Windows.Forms.Label
         Me.Label6 = New System.Windows.Forms.Label
@@ -225,7 +225,7 @@ Partial Class Form1
         Me.DataGridView1.BackgroundColor = System.Drawing.Color.White
         Me.DataGridView1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Food, Me.PortionSize, Me.Colories})
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Food, Me.PortionSize, Me.Calories})
         Me.DataGridView1.Location = New System.Drawing.Point(0, 6)
         Me.DataGridView1.MultiSelect = False
         Me.DataGridView1.Name = "DataGridView1"
@@ -246,11 +246,11 @@ Partial Class Form1
         Me.PortionSize.Name = "PortionSize"
         Me.PortionSize.ReadOnly = True
         '
-        'Colories
+        'Calories
         '
-        Me.Colories.HeaderText = "Calories"
-        Me.Colories.Name = "Colories"
-        Me.Colories.ReadOnly = True
+        Me.Calories.HeaderText = "Calories"
+        Me.Calories.Name = "Calories"
+        Me.Calories.ReadOnly = True
         '
         'LinkLabel1
         '
@@ -418,7 +418,7 @@ Partial Class Form1
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents Food As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents PortionSize As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Colories As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Calories As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
     Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents Label4 As System.Windows.Forms.Label
