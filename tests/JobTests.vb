@@ -1,6 +1,6 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>One test a job of ../shared/JOBS.md, through the forms as the program joins them.</summary>
+''' <summary>One test for each of the program's jobs, through the forms as the program joins them.</summary>
 Public Class JobTests
     Inherits FormTest
 
